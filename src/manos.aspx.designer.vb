@@ -1,0 +1,58 @@
+Option Strict On
+Option Explicit On
+
+
+Partial Public Class Manos
+    Implements Global.System.Web.SessionState.IRequiresSessionState
+
+    '''<summary>
+    '''Control lbu_Apelaciones.
+    '''</summary>
+    '''<remarks>
+    '''Campo generado automáticamente.
+    '''Para modificarlo, mueva la declaración del campo del archivo del diseñador al archivo de código subyacente.
+    '''</remarks>
+    Protected WithEvents lbu_Apelaciones As Global.System.Web.UI.WebControls.LinkButton
+
+    '''<summary>
+    '''Control lbu_Remates.
+    '''</summary>
+    '''<remarks>
+    '''Campo generado automáticamente.
+    '''Para modificarlo, mueva la declaración del campo del archivo del diseñador al archivo de código subyacente.
+    '''</remarks>
+    Protected WithEvents lbu_Remates As Global.System.Web.UI.WebControls.LinkButton
+
+    '''<summary>
+    '''Control lbu_ManoMaestro.
+    '''</summary>
+    '''<remarks>
+    '''Campo generado automáticamente.
+    '''Para modificarlo, mueva la declaración del campo del archivo del diseñador al archivo de código subyacente.
+    '''</remarks>
+    Protected WithEvents lbu_ManoMaestro As Global.System.Web.UI.WebControls.LinkButton
+
+    '''<summary>
+    '''Propiedad Profile.
+    '''</summary>
+    '''<remarks>
+    '''Propiedad generada automáticamente.
+    '''</remarks>
+    Protected ReadOnly Property Profile() As Global.System.Web.Profile.DefaultProfile
+        Get
+            Return CType(Context.Profile, Global.System.Web.Profile.DefaultProfile)
+        End Get
+    End Property
+
+    '''<summary>
+    '''Propiedad ApplicationInstance.
+    '''</summary>
+    '''<remarks>
+    '''Propiedad generada automáticamente.
+    '''</remarks>
+    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
+        Get
+            Return CType(Context.ApplicationInstance, Global.ASP.global_asax)
+        End Get
+    End Property
+End Class
