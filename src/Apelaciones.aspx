@@ -1,0 +1,2 @@
+<%@ Page %>
+<html><head><title>Apelaciones</title></head><body><h1>Apelaciones</h1></body></html>

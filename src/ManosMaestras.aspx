@@ -1,0 +1,2 @@
+<%@ Page %>
+<html><head><title>Manos maestras</title></head><body><h1>Manos maestras</h1></body></html>

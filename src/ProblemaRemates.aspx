@@ -1,0 +1,2 @@
+<%@ Page %>
+<html><head><title>Remates</title></head><body><h1>Remates</h1></body></html>
